@@ -21,8 +21,8 @@ Public Class UCBackupStart
     End Sub
 
     Private Sub MultiLanguage()
-        ' In the Baisc language the designer's English texts and the str fields stay as they are.
-        If (W10MPCL.MultiLanguage.CurrentLanguage <> W10MPCL.MultiLanguage.LanguageType.Baisc.ToString()) Then
+        ' In English the designer's English texts and the str fields stay as they are.
+        If (W10MPCL.MultiLanguage.CurrentLanguage <> W10MPCL.MultiLanguage.LanguageType.English.ToString()) Then
             W10MPCL.MultiLanguage.ComponentUpdateLangText(gbStartLayout, 2534)
             W10MPCL.MultiLanguage.ComponentUpdateLangText(lblBackupTiles, 2535)
             W10MPCL.MultiLanguage.ComponentUpdateLangText(btxBackupStart, 115)

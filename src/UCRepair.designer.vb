@@ -55,7 +55,7 @@ Partial Class UCRepair
         Me.gbRegStore.Size = New System.Drawing.Size(741, 129)
         Me.gbRegStore.TabIndex = 73
         Me.gbRegStore.TabStop = False
-        Me.gbRegStore.Text = "使用Windows商店效能提升"
+        Me.gbRegStore.Text = "Improve Windows Store performance"
         '
         'PictureBox1
         '
@@ -77,7 +77,7 @@ Partial Class UCRepair
         Me.btxFixWinStore.Size = New System.Drawing.Size(73, 44)
         Me.btxFixWinStore.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.btxFixWinStore.TabIndex = 7
-        Me.btxFixWinStore.Text = "修復"
+        Me.btxFixWinStore.Text = "Repair"
         '
         'lblFixWinStore
         '
@@ -101,7 +101,7 @@ Partial Class UCRepair
         Me.gbFixSettings.Size = New System.Drawing.Size(741, 129)
         Me.gbFixSettings.TabIndex = 74
         Me.gbFixSettings.TabStop = False
-        Me.gbFixSettings.Text = "修復Windows設定中應用程式相關項目"
+        Me.gbFixSettings.Text = "Repair the app items of Windows Settings"
         '
         'PictureBox2
         '
@@ -123,7 +123,7 @@ Partial Class UCRepair
         Me.btxFixSettings.Size = New System.Drawing.Size(73, 44)
         Me.btxFixSettings.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.btxFixSettings.TabIndex = 7
-        Me.btxFixSettings.Text = "修復"
+        Me.btxFixSettings.Text = "Repair"
         '
         'lblFixSettings
         '
@@ -135,7 +135,7 @@ Partial Class UCRepair
         Me.lblFixSettings.Name = "lblFixSettings"
         Me.lblFixSettings.Size = New System.Drawing.Size(551, 94)
         Me.lblFixSettings.TabIndex = 6
-        Me.lblFixSettings.Text = "如果無法變更設定中應用程式安裝或是解除安裝，可能是Windows使用初期主要帳戶故意設定為不能變更設定中應用程式相關項目。"
+        Me.lblFixSettings.Text = "If apps cannot be installed or uninstalled in Settings, the first main account of Windows may have been set so that the app items of Settings cannot be changed."
         '
         'btxBack
         '
@@ -147,7 +147,7 @@ Partial Class UCRepair
         Me.btxBack.Size = New System.Drawing.Size(109, 34)
         Me.btxBack.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.btxBack.TabIndex = 84
-        Me.btxBack.Text = "返回"
+        Me.btxBack.Text = "Back"
         '
         'gbRegWinApp
         '
@@ -160,7 +160,7 @@ Partial Class UCRepair
         Me.gbRegWinApp.Size = New System.Drawing.Size(741, 139)
         Me.gbRegWinApp.TabIndex = 85
         Me.gbRegWinApp.TabStop = False
-        Me.gbRegWinApp.Text = "修復大部份Windows應用程式註冊"
+        Me.gbRegWinApp.Text = "Repair the registration of most Windows apps"
         '
         'cbWindowsApps
         '
@@ -169,7 +169,7 @@ Partial Class UCRepair
         Me.cbWindowsApps.Name = "cbWindowsApps"
         Me.cbWindowsApps.Size = New System.Drawing.Size(176, 19)
         Me.cbWindowsApps.TabIndex = 75
-        Me.cbWindowsApps.Text = "刪除程式@(使用前請備份)"
+        Me.cbWindowsApps.Text = "Remove and reinstall the apps (back up first)"
         Me.cbWindowsApps.UseVisualStyleBackColor = True
         '
         'PictureBox3
@@ -192,7 +192,7 @@ Partial Class UCRepair
         Me.btnXFixAllApps.Size = New System.Drawing.Size(73, 44)
         Me.btnXFixAllApps.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.btnXFixAllApps.TabIndex = 7
-        Me.btnXFixAllApps.Text = "修復"
+        Me.btnXFixAllApps.Text = "Repair"
         '
         'lblFixWinApps
         '

@@ -14,9 +14,9 @@ Public Class UCRepair
     End Sub
 
     Private Sub UpdateLanguage()
-        ' Texts are replaced only when a language other than the Initialized value is set;
+        ' Texts are replaced only when a language other than English is set;
         ' otherwise the designer texts stay.
-        If W10MPCL.MultiLanguage.CurrentLanguage <> W10MPCL.MultiLanguage.LanguageType.Initialized.ToString() Then
+        If W10MPCL.MultiLanguage.CurrentLanguage <> W10MPCL.MultiLanguage.LanguageType.English.ToString() Then
 
             W10MPCL.MultiLanguage.ComponentUpdateLangText(gbRegStore, 1565)
             W10MPCL.MultiLanguage.ComponentUpdateLangText(lblFixWinStore, 1566)

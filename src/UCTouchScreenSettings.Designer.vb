@@ -52,7 +52,7 @@ Partial Class UCTouchScreenSettings
         Me.gbFriction.Size = New System.Drawing.Size(611, 356)
         Me.gbFriction.TabIndex = 71
         Me.gbFriction.TabStop = False
-        Me.gbFriction.Text = ""
+        Me.gbFriction.Text = "Friction"
         '
         'lblFrictionAmount
         '
@@ -64,7 +64,7 @@ Partial Class UCTouchScreenSettings
         Me.lblFrictionAmount.Name = "lblFrictionAmount"
         Me.lblFrictionAmount.Size = New System.Drawing.Size(273, 22)
         Me.lblFrictionAmount.TabIndex = 74
-        Me.lblFrictionAmount.Text = ""
+        Me.lblFrictionAmount.Text = "Friction amount:"
         Me.lblFrictionAmount.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'nudFriction
@@ -99,7 +99,7 @@ Partial Class UCTouchScreenSettings
         Me.btxOK.Size = New System.Drawing.Size(96, 34)
         Me.btxOK.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.btxOK.TabIndex = 88
-        Me.btxOK.Text = ""
+        Me.btxOK.Text = "OK"
         '
         'btxRestore
         '
@@ -112,7 +112,7 @@ Partial Class UCTouchScreenSettings
         Me.btxRestore.Size = New System.Drawing.Size(96, 34)
         Me.btxRestore.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.btxRestore.TabIndex = 87
-        Me.btxRestore.Text = ""
+        Me.btxRestore.Text = "Default"
         '
         'btxBack
         '
@@ -125,7 +125,7 @@ Partial Class UCTouchScreenSettings
         Me.btxBack.Size = New System.Drawing.Size(96, 34)
         Me.btxBack.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.btxBack.TabIndex = 86
-        Me.btxBack.Text = ""
+        Me.btxBack.Text = "Back"
         '
         'grbTouch
         '
@@ -159,7 +159,7 @@ Partial Class UCTouchScreenSettings
         Me.lblDisableTouch.Name = "lblDisableTouch"
         Me.lblDisableTouch.Size = New System.Drawing.Size(129, 15)
         Me.lblDisableTouch.TabIndex = 91
-        Me.lblDisableTouch.Text = ""
+        Me.lblDisableTouch.Text = "Disable touch screen"
         '
         'sbDisableTouch
         '

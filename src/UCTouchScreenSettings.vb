@@ -4,7 +4,7 @@ Public Class UCTouchScreenSettings
     ' Module_Tweaks 類別屬性
     Private objMyCLSWindowsStore As New Module_Tweaks.MyCLSWindowsStoreTweak
     ' ShowHelpTip Message
-    Private str1 As String = "觸控螢幕設定完成，請重新啟動電腦使設定生效。"
+    Private str1 As String = "Touch screen settings are saved. Restart the computer for them to take effect."
 
     Private Sub UCTouchScreenSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MultiLanguage()

@@ -22,7 +22,7 @@ Public Class UCTweakAppStore
 
     Private Sub MultiLanguage()
         ' The designer text is English, so only other languages need translating.
-        If Not W10MPCL.MultiLanguage.CurrentLanguage = W10MPCL.MultiLanguage.LanguageType.en.ToString Then
+        If Not W10MPCL.MultiLanguage.CurrentLanguage = W10MPCL.MultiLanguage.LanguageType.English.ToString Then
 
             W10MPCL.MultiLanguage.SwitchButtonUpdateLangText(sbRemoveWindowsStore)
             W10MPCL.MultiLanguage.SwitchButtonUpdateLangText(sbDisableAutoDownload)
