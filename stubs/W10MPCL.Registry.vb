@@ -6,8 +6,8 @@ Namespace W10MPCL
         ''' <summary>The HKEY_CURRENT_USER subkey where this program keeps its own settings.</summary>
         Public Const SubProgramRegistryConfigKey As String = "Software\WindowsAppSettings"
 
-        ''' <summary>The program's title; it starts as the entry assembly's title.</summary>
-        Public appTitle As String = DirectCast(Attribute.GetCustomAttribute(Reflection.Assembly.GetEntryAssembly(), GetType(Reflection.AssemblyTitleAttribute)), Reflection.AssemblyTitleAttribute)?.Title
+        ''' <summary>The program's title; it starts as the entry assembly's title (this library's under a host with none).</summary>
+        Public appTitle As String = DirectCast(Attribute.GetCustomAttribute(If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetExecutingAssembly()), GetType(Reflection.AssemblyTitleAttribute)), Reflection.AssemblyTitleAttribute)?.Title
 
         ''' <summary>Opens a key named with its hive; a name without a known hive is taken from HKEY_LOCAL_MACHINE.</summary>
         Friend Function OpenFullKey(fullKeyPath As String, writable As Boolean, Optional create As Boolean = False) As RegistryKey

@@ -188,6 +188,7 @@ Namespace W10MPCL
                 Try
                     Dim script As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Scripts", name & ".ps1")
                     Dim start As New ProcessStartInfo("pwsh", "-NoProfile -NonInteractive -File """ & script & """") With {.UseShellExecute = False, .RedirectStandardError = True}
+                    start.EnvironmentVariables("NO_COLOR") = "1"
                     Using run As Process = Process.Start(start)
                         Dim errors As String = run.StandardError.ReadToEnd()
                         run.WaitForExit()
