@@ -102,7 +102,7 @@ Namespace DevComponents.DotNetBar
         Public Property ManagerStyle As eDotNetBarStyle
     End Class
 
-    ''' <summary>Shows a control's balloon text in a pop-up when the mouse rests on the control.</summary>
+    ''' <summary>Shows a control's balloon text in a pop-up while the mouse rests on the control.</summary>
     Public Class BalloonTip
         Inherits System.ComponentModel.Component
         Private ReadOnly texts As New Dictionary(Of Control, String)
@@ -113,12 +113,11 @@ Namespace DevComponents.DotNetBar
             popup.ToolTipTitle = caption
         End Sub
 
-        Public Function GetBalloonText(control As Control) As String
-            Return If(texts.ContainsKey(control), texts(control), Nothing)
-        End Function
-
         Public Sub SetBalloonText(control As Control, text As String)
-            If Not texts.ContainsKey(control) Then AddHandler control.MouseHover, AddressOf ShowBalloon
+            If Not texts.ContainsKey(control) Then
+                AddHandler control.MouseHover, AddressOf ShowBalloon
+                AddHandler control.MouseLeave, Sub() popup.Hide(control)
+            End If
             texts(control) = text
         End Sub
 
@@ -131,7 +130,7 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
-        Public Sub ShowBalloon(sender As Object, e As EventArgs)
+        Private Sub ShowBalloon(sender As Object, e As EventArgs)
             Dim control As Control = DirectCast(sender, Control)
             RaiseEvent BalloonDisplaying(Me, EventArgs.Empty)
             popup.Show(texts(control), control, 0, control.Height)

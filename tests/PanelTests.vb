@@ -9,12 +9,17 @@ Public Class PanelTests
         Return CStr(Registry.CurrentUser.OpenSubKey(GeoKey)?.GetValue("Nation"))
     End Function
 
-    <Fact>
-    Public Sub StoreRegionPanelListsAppliesConvertsLinksAndGoesBack()
+    Private Shared Function OpenRegionPanel() As UCWindowsStoreRegion
         Registry.CurrentUser.DeleteSubKeyTree(GeoKey, False)
         Dim form As MainForm = NewMainForm()
         form.mtiWindowsStoreRegion.RaiseClick()
-        Dim region As UCWindowsStoreRegion = Panel(Of UCWindowsStoreRegion)(form)
+        Return Panel(Of UCWindowsStoreRegion)(form)
+    End Function
+
+    <Fact>
+    Public Sub StoreRegionPanelListsAppliesConvertsLinksAndGoesBack()
+        Dim region As UCWindowsStoreRegion = OpenRegionPanel()
+        Dim form As Form = region.FindForm()
         Assert.True(region.ComboBox1.Items.Count > 100)
         Assert.Contains("United States", region.lblCurrentLocation.Text)
 
@@ -37,10 +42,7 @@ Public Class PanelTests
 
     <Fact>
     Public Sub StoreRegionPanelAppliesNoEmptySelection()
-        Registry.CurrentUser.DeleteSubKeyTree(GeoKey, False)
-        Dim form As MainForm = NewMainForm()
-        form.mtiWindowsStoreRegion.RaiseClick()
-        Dim region As UCWindowsStoreRegion = Panel(Of UCWindowsStoreRegion)(form)
+        Dim region As UCWindowsStoreRegion = OpenRegionPanel()
         region.ComboBox1.SelectedIndex = -1
         region.btxApply.PerformClick()
         Assert.Null(Nation())
