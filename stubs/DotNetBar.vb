@@ -79,7 +79,6 @@ Namespace DevComponents.DotNetBar
     Public Class BaseItem
         Public Property Name As String
         Public Property Text As String
-        Public ReadOnly Property SubItems As New List(Of BaseItem)
         Public Event Click As EventHandler
 
         Public Sub RaiseClick()
@@ -89,6 +88,7 @@ Namespace DevComponents.DotNetBar
 
     Public Class ItemContainer
         Inherits BaseItem
+        Public ReadOnly Property SubItems As New List(Of BaseItem)
         Public Property ItemSpacing As Integer
         Public Property MultiLine As Boolean
         Public ReadOnly Property BackgroundStyle As New ElementStyle
