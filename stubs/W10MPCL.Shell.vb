@@ -167,8 +167,19 @@ Namespace W10MPCL
     End Module
 
     Public Module InstanceRunning
+        ''' <summary>Under Mono every program's process bears Mono's name, so the program is looked for in the command lines of Mono's processes.</summary>
         Public Function InstanceRunning() As Boolean
-            Return Process.GetProcessesByName(Process.GetCurrentProcess().ProcessName).Length > 1
+            Dim program As String = Path.GetFileName(Reflection.Assembly.GetEntryAssembly().Location)
+            Dim own As Integer = Process.GetCurrentProcess().Id
+            For Each other As Process In Process.GetProcesses()
+                If other.Id = own OrElse Not other.ProcessName.StartsWith("mono") Then Continue For
+                Try
+                    If File.ReadAllText("/proc/" & other.Id & "/cmdline").Split(ChrW(0)).Any(Function(argument) Path.GetFileName(argument) = program) Then Return True
+                Catch ex As Exception
+                    ' The process ended, or its command line cannot be read.
+                End Try
+            Next
+            Return False
         End Function
     End Module
 
