@@ -2,12 +2,11 @@ Imports DevComponents.DotNetBar.Metro
 
 Public Class MainFormTests
 
-    <Fact>
-    Public Sub StartUpEndsAtTheFirstFailingCheckWithoutShowingMainForm()
+    ''' <summary>Starts the program as the README does, answers the one message it shows, and checks that it then ends.</summary>
+    Private Shared Sub StartAndAnswerOneMessage()
         Dim program As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsAppSettings.exe")
         Using run As Process = Process.Start(New ProcessStartInfo("mono", """" & program & """") With {.UseShellExecute = False})
             Try
-                ' The Windows version check fails first here: one message, then the process ends.
                 Dim search As Process = Process.Start(New ProcessStartInfo("timeout", "60 xdotool search --sync --name ""^WindowsAppSettings - """) With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 Dim window As String = search.StandardOutput.ReadLine()
                 Assert.NotNull(window)
@@ -18,6 +17,22 @@ Public Class MainFormTests
                 If Not run.HasExited Then run.Kill()
             End Try
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartUpEndsAtTheFirstFailingCheckWithoutShowingMainForm()
+        ' Here the Windows version check fails first.
+        StartAndAnswerOneMessage()
+        ' On Windows 10 the licence check, which always refuses, ends it.
+        Dim versionKey As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion"
+        Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(versionKey)
+            key.SetValue("CurrentMajorVersionNumber", 10, RegistryValueKind.DWord)
+        End Using
+        Try
+            StartAndAnswerOneMessage()
+        Finally
+            Registry.LocalMachine.DeleteSubKeyTree(versionKey)
+        End Try
     End Sub
 
     <Fact>
