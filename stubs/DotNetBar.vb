@@ -255,6 +255,14 @@ Namespace DevComponents.DotNetBar.Metro
             DoubleBuffered = True
         End Sub
 
+        Private Iterator Function Tiles() As IEnumerable(Of MetroTileItem)
+            For Each container As ItemContainer In Items
+                For Each tile As MetroTileItem In container.SubItems
+                    Yield tile
+                Next
+            Next
+        End Function
+
         Private Sub LayoutTiles()
             Dim x As Integer = ItemSpacing, y As Integer = ItemSpacing, rowHeight As Integer = 0
             For Each container As ItemContainer In Items
@@ -273,25 +281,21 @@ Namespace DevComponents.DotNetBar.Metro
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             LayoutTiles()
-            For Each container As ItemContainer In Items
-                For Each tile As MetroTileItem In container.SubItems
-                    Using brush As New SolidBrush(tile.TileBackColor)
-                        e.Graphics.FillRectangle(brush, tile.Bounds)
-                    End Using
-                    If tile.Image IsNot Nothing Then e.Graphics.DrawImage(tile.Image, tile.Bounds.X + 8, tile.Bounds.Y + 8)
-                    Dim textArea As New Rectangle(tile.Bounds.X + 8, tile.Bounds.Bottom - 40, tile.Bounds.Width - 16, 36)
-                    TextRenderer.DrawText(e.Graphics, tile.Text, Font, textArea, Color.White, TextFormatFlags.Bottom Or TextFormatFlags.WordBreak)
-                Next
+            For Each tile As MetroTileItem In Tiles()
+                Using brush As New SolidBrush(tile.TileBackColor)
+                    e.Graphics.FillRectangle(brush, tile.Bounds)
+                End Using
+                If tile.Image IsNot Nothing Then e.Graphics.DrawImage(tile.Image, tile.Bounds.X + 8, tile.Bounds.Y + 8)
+                Dim textArea As New Rectangle(tile.Bounds.X + 8, tile.Bounds.Bottom - 40, tile.Bounds.Width - 16, 36)
+                TextRenderer.DrawText(e.Graphics, tile.Text, Font, textArea, Color.White, TextFormatFlags.Bottom Or TextFormatFlags.WordBreak)
             Next
         End Sub
 
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
             LayoutTiles()
-            For Each container As ItemContainer In Items
-                For Each tile As MetroTileItem In container.SubItems
-                    If tile.Bounds.Contains(e.Location) Then tile.RaiseClick()
-                Next
+            For Each tile As MetroTileItem In Tiles()
+                If tile.Bounds.Contains(e.Location) Then tile.RaiseClick()
             Next
         End Sub
     End Class

@@ -94,7 +94,9 @@ Namespace W10MPCL
         End Sub
 
         ''' <summary>Every location .NET knows, one per GeoId, by name.</summary>
-        Private Shared Function Locations() As SortedDictionary(Of String, Integer)
+        Private Shared ReadOnly Locations As SortedDictionary(Of String, Integer) = FindLocations()
+
+        Private Shared Function FindLocations() As SortedDictionary(Of String, Integer)
             Dim byName As New SortedDictionary(Of String, Integer)
             For Each culture As CultureInfo In CultureInfo.GetCultures(CultureTypes.SpecificCultures)
                 Dim region As New RegionInfo(culture.Name)
@@ -107,7 +109,7 @@ Namespace W10MPCL
             Dim table As New DataTable
             table.Columns.Add("Name", GetType(String))
             table.Columns.Add("GeoId", GetType(Integer))
-            For Each location As KeyValuePair(Of String, Integer) In Locations()
+            For Each location As KeyValuePair(Of String, Integer) In Locations
                 table.Rows.Add(location.Key, location.Value)
             Next
             comboBox.DisplayMember = "Name"
@@ -121,11 +123,11 @@ Namespace W10MPCL
 
         Public Function GetCurentGeoLocation() As String
             Dim id As Integer = GetCurentGeoID()
-            Return Locations().FirstOrDefault(Function(location) location.Value = id).Key
+            Return Locations.FirstOrDefault(Function(location) location.Value = id).Key
         End Function
 
         Public Function SetLocation(id As Integer) As Boolean
-            If Not Locations().ContainsValue(id) Then Return False
+            If Not Locations.ContainsValue(id) Then Return False
             OperateRegistry.REG_SZ_SetValue(Registry.CurrentUser, GeoKey, "Nation", id.ToString(), False)
             Return True
         End Function
