@@ -76,10 +76,12 @@ Public Class UCWindowsStoreRegion
             obj = New SolidBrush(Color.Red)
             Dim newFont As Font = New Font(e.Font, FontStyle.Bold)
             e.Graphics.DrawString(txt, newFont, obj, e.Bounds, StringFormat.GenericDefault)
+            newFont.Dispose()
         Else
             obj = New SolidBrush(e.ForeColor)
             e.Graphics.DrawString(txt, e.Font, obj, e.Bounds, StringFormat.GenericDefault)
         End If
+        obj.Dispose()
 
         ' Draw the focus rectangle if the item has the focus.
         e.DrawFocusRectangle()
@@ -121,6 +123,7 @@ Public Class UCWindowsStoreRegion
         proc.StartInfo.Arguments = "shell:appsFolder\Microsoft.WindowsStore_8wekyb3d8bbwe!App"
 
         proc.Start()
+        proc.Dispose()
     End Sub
 
     Private Sub btxConvertToUS_Click(sender As Object, e As EventArgs) Handles btxConvertToUS.Click
