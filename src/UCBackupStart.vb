@@ -8,11 +8,11 @@ Public Class UCBackupStart
     Private defaultLayoutsFile As String = "start.bin"
     Private defaultAccount As String = "Software\Microsoft\Windows\CurrentVersion\Explorer\StartPage2"
 
-    Private str1 As String = "Backup startup layout succeeded. Backup folder:"
-    Private str2 As String = "After logoff or reboot system, the start menu layout or tiles will be restore."
-    Private str3 As String = "The action will restore default setting and restart system, do you want to continue."
-    Private str4 As String = "Restore default setting end, must re logon or restart system."
-    Private str5 As String = "Do you want open the backup folder."
+    Private strBackupDone As String = "Backup startup layout succeeded. Backup folder:"
+    Private strRestoreAfterLogOff As String = "After logoff or reboot system, the start menu layout or tiles will be restore."
+    Private strConfirmSystemDefault As String = "The action will restore default setting and restart system, do you want to continue."
+    Private strSystemDefaultDone As String = "Restore default setting end, must re logon or restart system."
+    Private strOpenBackupFolder As String = "Do you want open the backup folder."
 
     Private Sub UserControlBackupStart_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MultiLanguage()  '調用多语言函数.
@@ -29,11 +29,11 @@ Public Class UCBackupStart
             W10MPCL.MultiLanguage.ComponentUpdateLangText(btxRestoreStart, 116)
             W10MPCL.MultiLanguage.ComponentUpdateLangText(btnxSystemDefault, 919)
             W10MPCL.MultiLanguage.ComponentUpdateLangText(btxBack, 1558)
-            W10MPCL.MultiLanguage.StringUpdateLangText(str1, 2536)
-            W10MPCL.MultiLanguage.StringUpdateLangText(str2, 2537)
-            W10MPCL.MultiLanguage.StringUpdateLangText(str3, 2310)
-            W10MPCL.MultiLanguage.StringUpdateLangText(str4, 2539)
-            W10MPCL.MultiLanguage.StringUpdateLangText(str5, 343)
+            W10MPCL.MultiLanguage.StringUpdateLangText(strBackupDone, 2536)
+            W10MPCL.MultiLanguage.StringUpdateLangText(strRestoreAfterLogOff, 2537)
+            W10MPCL.MultiLanguage.StringUpdateLangText(strConfirmSystemDefault, 2310)
+            W10MPCL.MultiLanguage.StringUpdateLangText(strSystemDefaultDone, 2539)
+            W10MPCL.MultiLanguage.StringUpdateLangText(strOpenBackupFolder, 343)
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Public Class UCBackupStart
                         ' The folder is remembered only after both parts are saved, so the next
                         ' dialog opens there.
                         BackupStartDirectory = directory
-                        If (MessageBox.Show(str1 + " " + str5, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
+                        If (MessageBox.Show(strBackupDone + " " + strOpenBackupFolder, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
                             Process.Start("explorer", "/e," + directory)
                         End If
                     End If
@@ -88,9 +88,9 @@ Public Class UCBackupStart
                     ' The name must match defaultLayoutsFile, because the backup copies that file
                     ' into the folder under its own name.
                     If (FileOperate.ShellCopy(directory + "\start.bin", defaultLayoutsFolder, False, True) = 0) Then
-                        If (MessageBox.Show(str2, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
+                        If (MessageBox.Show(strRestoreAfterLogOff, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
                             ' The restored key and file take effect only after the user logs off,
-                            ' as str2 tells them.
+                            ' as strRestoreAfterLogOff tells them.
                             Shutdown.ExitWindows(Shutdown.RestartOptions.LogOff, True)
                         End If
                     End If
@@ -103,7 +103,7 @@ Public Class UCBackupStart
     End Sub
 
     Private Sub btnxSystemDefault_Click(sender As Object, e As EventArgs) Handles btnxSystemDefault.Click
-        If (MessageBox.Show(str3, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
+        If (MessageBox.Show(strConfirmSystemDefault, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
             FormSetting.WaitCursor(True, Me, sender)
             Try
                 ' With False, a missing key raises no exception, and File.Delete ignores a missing
@@ -111,7 +111,7 @@ Public Class UCBackupStart
                 ' prompt.
                 Registry.CurrentUser.DeleteSubKeyTree(defaultAccount, False)
                 File.Delete(defaultLayoutsFolder + "\" + defaultLayoutsFile)
-                If (MessageBox.Show(str4, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
+                If (MessageBox.Show(strSystemDefaultDone, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
                     Shutdown.ExitWindows(Shutdown.RestartOptions.LogOff, True)
                 End If
             Catch ex As Exception

@@ -4,7 +4,7 @@ Public Class UCTouchScreenSettings
     ' Module_Tweaks 類別屬性
     Private objMyCLSWindowsStore As New Module_Tweaks.MyCLSWindowsStoreTweak
     ' ShowHelpTip Message
-    Private str1 As String = "Touch screen settings are saved. Restart the computer for them to take effect."
+    Private strSettingsSaved As String = "Touch screen settings are saved. Restart the computer for them to take effect."
 
     Private Sub UCTouchScreenSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MultiLanguage()
@@ -42,7 +42,7 @@ Public Class UCTouchScreenSettings
             W10MPCL.MultiLanguage.ComponentUpdateLangText(btxOK, 53)
 
             ' PopupNotifyForm
-            W10MPCL.MultiLanguage.StringUpdateLangText(str1, 991)
+            W10MPCL.MultiLanguage.StringUpdateLangText(strSettingsSaved, 991)
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Public Class UCTouchScreenSettings
         End With
 
         ' 顯示 5 秒後消失
-        W10MPCL.ShowHelpTip.ToastNotification(Me, str1, 5000, DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+        W10MPCL.ShowHelpTip.ToastNotification(Me, strSettingsSaved, 5000, DevComponents.DotNetBar.eToastPosition.MiddleCenter)
     End Sub
 
     Private Sub btxRestore_Click(sender As Object, e As EventArgs) Handles btxRestore.Click

@@ -3,7 +3,7 @@ Imports W10MPCL
 Public Class UCTweakAppStore
 
     Dim objMyCLSWindowsStore As New MyCLSWindowsStoreTweak
-    Dim str2 As String = ResourceStrings.StringTable.ReadPackedString(5109)
+    Dim strConfirmRestore As String = ResourceStrings.StringTable.ReadPackedString(5109)
 
     Private Sub UserControlTweak_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MultiLanguage()
@@ -36,7 +36,7 @@ Public Class UCTweakAppStore
             W10MPCL.MultiLanguage.ComponentUpdateLangText(btxRestore, 116) 'DEFAULT
             W10MPCL.MultiLanguage.ComponentUpdateLangText(btxOK, 53)
 
-            W10MPCL.MultiLanguage.StringUpdateLangText(str2, 992)
+            W10MPCL.MultiLanguage.StringUpdateLangText(strConfirmRestore, 992)
 
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class UCTweakAppStore
     End Sub
 
     Private Sub btxRestore_Click(sender As Object, e As EventArgs) Handles btxRestore.Click
-        Dim result = MessageBox.Show(str2, appTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        Dim result = MessageBox.Show(strConfirmRestore, appTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If result = DialogResult.Yes Then
             SetCheckbox.TurnoffAllSwitchButton(Me, False)
             ' Reuses the OK handler, so the reset switch values are saved and the restart prompt

@@ -5,12 +5,12 @@ Public Class UCWindowsStoreRegion
     Dim objGLI As GeoLocationInfo
     Dim CurrentGeoLocation As String
 
-    Dim str1 As String = "Romania"
-    Dim str2 As String = "Current loaction:"
-    Dim str3 As String = "Covert to current store location:"
-    Dim str4 As String = "Create shortcut success so that you double click to restart explorer."
-    Dim str5 As String = "Switch store location:"
-    Dim str6 As String = "Shell advise you to restart computer to take effect."
+    Dim strHighlightedLocation As String = "Romania"
+    Dim strCurrentLocation As String = "Current loaction:"
+    Dim strConvertToCurrentStore As String = "Covert to current store location:"
+    Dim strShortcutCreated As String = "Create shortcut success so that you double click to restart explorer."
+    Dim strSwitchLocation As String = "Switch store location:"
+    Dim strRestartAdvice As String = "Shell advise you to restart computer to take effect."
 
     Private Sub UserControlWindowsStoreRegion_Load(sender As Object, e As EventArgs) Handles Me.Load
         MultiLanguage()
@@ -43,12 +43,12 @@ Public Class UCWindowsStoreRegion
         W10MPCL.MultiLanguage.ComponentUpdateLangText(btxApply, 471)
 
 
-        W10MPCL.MultiLanguage.StringUpdateLangText(str1, 1553)
-        W10MPCL.MultiLanguage.StringUpdateLangText(str2, 1581)
-        W10MPCL.MultiLanguage.StringUpdateLangText(str3, 1582)
-        W10MPCL.MultiLanguage.StringUpdateLangText(str4, 947)
-        W10MPCL.MultiLanguage.StringUpdateLangText(str5, 1585)
-        W10MPCL.MultiLanguage.StringUpdateLangText(str6, 1586)
+        W10MPCL.MultiLanguage.StringUpdateLangText(strHighlightedLocation, 1553)
+        W10MPCL.MultiLanguage.StringUpdateLangText(strCurrentLocation, 1581)
+        W10MPCL.MultiLanguage.StringUpdateLangText(strConvertToCurrentStore, 1582)
+        W10MPCL.MultiLanguage.StringUpdateLangText(strShortcutCreated, 947)
+        W10MPCL.MultiLanguage.StringUpdateLangText(strSwitchLocation, 1585)
+        W10MPCL.MultiLanguage.StringUpdateLangText(strRestartAdvice, 1586)
 
     End Sub
 
@@ -70,9 +70,9 @@ Public Class UCWindowsStoreRegion
 
         Dim obj As SolidBrush
 
-        ' str1 is translated in MultiLanguage before this handler is attached, so the match uses
-        ' the localized name.
-        If txt.Contains(str1) Then
+        ' strHighlightedLocation is translated in MultiLanguage before this handler is attached,
+        ' so the match uses the localized name.
+        If txt.Contains(strHighlightedLocation) Then
             obj = New SolidBrush(Color.Red)
             Dim newFont As Font = New Font(e.Font, FontStyle.Bold)
             e.Graphics.DrawString(txt, newFont, obj, e.Bounds, StringFormat.GenericDefault)
@@ -101,9 +101,9 @@ Public Class UCWindowsStoreRegion
         objGLI.GetAllGeoLocations()
 
         CurrentGeoLocation = objGLI.GetCurentGeoLocation()
-        lblCurrentLocation.Text = str2 & vbTab & CurrentGeoLocation
+        lblCurrentLocation.Text = strCurrentLocation & vbTab & CurrentGeoLocation
 
-        lilConvertToCurrentStore.Text = str3 & " " & CurrentGeoLocation
+        lilConvertToCurrentStore.Text = strConvertToCurrentStore & " " & CurrentGeoLocation
     End Sub
     Private Sub lilConvertToCurrentStore_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lilConvertToCurrentStore.LinkClicked
         Dim newID As Integer = objGLI.GetCurentGeoID()
@@ -113,7 +113,7 @@ Public Class UCWindowsStoreRegion
 
         ' The arguments come out as "setstore <id>". For example, id 42 gives "setstore 42".
         If W10MPCL.Shortcut.CreateShortcut(shortcutPath, targetPath, PublicEnum.EnumActionType.SetStore.ToString().ToLower() & " " & newID, "", 0, "", "", Keys.None, ProcessWindowStyle.Normal, False) Then
-            ShowHelpTip.ToastNotification(Me, str4, 5000, eToastPosition.MiddleCenter)
+            ShowHelpTip.ToastNotification(Me, strShortcutCreated, 5000, eToastPosition.MiddleCenter)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Public Class UCWindowsStoreRegion
 
         If updated = True Then
             Call btxRefresh_Click(Nothing, Nothing)
-            ShowHelpTip.ToastNotification(Me, str5 & " " & str6, 5000, eToastPosition.MiddleCenter)
+            ShowHelpTip.ToastNotification(Me, strSwitchLocation & " " & strRestartAdvice, 5000, eToastPosition.MiddleCenter)
         End If
     End Sub
 
@@ -150,7 +150,7 @@ Public Class UCWindowsStoreRegion
 
         If succeed = True Then
             Call btxRefresh_Click(Nothing, Nothing)
-            ShowHelpTip.ToastNotification(Me, str5 & " " & oldGeoLocaion, 5000, eToastPosition.MiddleCenter)
+            ShowHelpTip.ToastNotification(Me, strSwitchLocation & " " & oldGeoLocaion, 5000, eToastPosition.MiddleCenter)
         End If
     End Sub
 

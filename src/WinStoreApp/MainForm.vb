@@ -27,8 +27,8 @@ Public Class MainForm
     Dim o_UCBackupStart As UCBackupStart
     Dim o_TouchScreen As UCTouchScreenSettings
 
-    Dim str1 As String = "Version"
-    Dim str2 As String = "No Touch Screen detected"
+    Dim strVersion As String = "Version"
+    Dim strNoTouchScreen As String = "No Touch Screen detected"
 
     ''' <summary>
     ''' Builds the launcher, and ends the process before it shows if any startup check fails.
@@ -46,7 +46,7 @@ Public Class MainForm
 
         peTitle.Text = appTitle.Split("-")(1).Trim
 
-        lblVersion.Text = str1 + "  v: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor
+        lblVersion.Text = strVersion + "  v: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor
 
         ' End stops the whole process at once. The checks run in this order, so registration is
         ' asked for only when the OS version passes and no other instance is running.
@@ -66,7 +66,7 @@ Public Class MainForm
 
     ''' <summary>
     ''' Runs before the title and version text are built, so both use the translated appTitle and
-    ''' str1. English keeps the designer text.
+    ''' strVersion. English keeps the designer text.
     ''' </summary>
     Private Sub MultiLanguage()
         ' Modify MainForm Language
@@ -90,8 +90,8 @@ Public Class MainForm
             MetroTileItemUpdateLangText(mtiCleanWinStoreCache, 1548)
 
             ' String in Class
-            StringUpdateLangText(str1, 772)             ' "Version"
-            StringUpdateLangText(str2, 1552)            ' "No Touch Screen detected"
+            StringUpdateLangText(strVersion, 772)       ' "Version"
+            StringUpdateLangText(strNoTouchScreen, 1552) ' "No Touch Screen detected"
 
         End If
     End Sub
@@ -139,7 +139,7 @@ Public Class MainForm
         ' Check if Touch Screen exists
         If DetectTouchScreen.Count = 0 Then
             ' Without a touch device, only a five-second message is shown and no panel opens.
-            ToastNotification(Me, str2, 5000, DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+            ToastNotification(Me, strNoTouchScreen, 5000, DevComponents.DotNetBar.eToastPosition.MiddleCenter)
             Return
         End If
 
