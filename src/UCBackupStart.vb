@@ -6,7 +6,7 @@ Public Class UCBackupStart
     Private Shared configKeyName As String = SoftwareInfo.SubProgramRegistryConfigKey
     Private defaultLayoutsFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\Microsoft\Windows\"
     Private defaultLayoutsFile As String = "start.bin"
-    Private defaultAccount As String = "Software\Microsoft\Windows\CurrentVersion\Explorer\StartPage2"
+    Private startLayoutKey As String = "Software\Microsoft\Windows\CurrentVersion\Explorer\StartPage2"
 
     Private strBackupDone As String = "Backup startup layout succeeded. Backup folder:"
     Private strRestoreAfterLogOff As String = "After logoff or reboot system, the start menu layout or tiles will be restore."
@@ -55,7 +55,7 @@ Public Class UCBackupStart
                 ' The registry export runs first. The layout file is copied only if the export
                 ' succeeds, so a backup folder is never left with start.bin but no
                 ' StartLayout.reg.
-                If (BackupRestoreRegistryKey.ExportRegKey(directory + "\StartLayout.reg", "HKEY_CURRENT_USER\" + defaultAccount, False)) Then
+                If (BackupRestoreRegistryKey.ExportRegKey(directory + "\StartLayout.reg", "HKEY_CURRENT_USER\" + startLayoutKey, False)) Then
                     ' Only a zero result from ShellCopy counts as success. Any other value skips
                     ' the remembered folder and the prompt.
                     If (FileOperate.ShellCopy(defaultLayoutsFolder + "\" + defaultLayoutsFile, directory, False, True) = 0) Then
@@ -109,7 +109,7 @@ Public Class UCBackupStart
                 ' With False, a missing key raises no exception, and File.Delete ignores a missing
                 ' file. A reset on a layout that is already default still reaches the log-off
                 ' prompt.
-                Registry.CurrentUser.DeleteSubKeyTree(defaultAccount, False)
+                Registry.CurrentUser.DeleteSubKeyTree(startLayoutKey, False)
                 File.Delete(defaultLayoutsFolder + "\" + defaultLayoutsFile)
                 If (MessageBox.Show(strSystemDefaultDone, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
                     Shutdown.ExitWindows(Shutdown.RestartOptions.LogOff, True)

@@ -139,7 +139,7 @@ Public Class UCWindowsStoreRegion
     Private Sub btxApply_Click(sender As Object, e As EventArgs) Handles btxApply.Click
         ' The selected name is read before the refresh rebuilds the list, because the toast still
         ' needs it afterwards.
-        Dim oldGeoLocaion As String = ComboBox1.Text
+        Dim selectedGeoLocation As String = ComboBox1.Text
         Dim newGeoID As Integer = Convert.ToInt32(ComboBox1.SelectedValue)
         Dim succeed As Boolean = False
 
@@ -150,7 +150,7 @@ Public Class UCWindowsStoreRegion
 
         If succeed = True Then
             Call btxRefresh_Click(Nothing, Nothing)
-            ShowHelpTip.ToastNotification(Me, strSwitchLocation & " " & oldGeoLocaion, 5000, eToastPosition.MiddleCenter)
+            ShowHelpTip.ToastNotification(Me, strSwitchLocation & " " & selectedGeoLocation, 5000, eToastPosition.MiddleCenter)
         End If
     End Sub
 
