@@ -22,7 +22,7 @@ Public Class UCTouchScreenSettings
             Try
                 ' nudFriction accepts only 0 to 64; a stored value outside that range throws and
                 ' is ignored, leaving the control at 0.
-                nudFriction.Value = CDec(.Friction)
+                nudFriction.Value = .Friction
             Catch ex As Exception
 
             End Try
@@ -70,7 +70,7 @@ Public Class UCTouchScreenSettings
         ' 32.
         sbDisableTouch.Value = False
 
-        nudFriction.Value = CDec(32)
+        nudFriction.Value = 32
         objMyCLSWindowsStore.Friction = 32
 
         ' Saves the defaults and shows the restart notice.

@@ -66,8 +66,7 @@ Public Class UCTweakAppStore
     End Sub
 
     Private Sub btxRestore_Click(sender As Object, e As EventArgs) Handles btxRestore.Click
-        Dim result = MessageBox.Show(strConfirmRestore, appTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If result = DialogResult.Yes Then
+        If MessageBox.Show(strConfirmRestore, appTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             SetCheckbox.TurnoffAllSwitchButton(Me, False)
             ' Reuses the OK handler, so the reset switch values are saved and the restart prompt
             ' follows, the same as a manual save. The handler ignores its arguments, so Nothing is

@@ -127,10 +127,7 @@ Public Class UCWindowsStoreRegion
     End Sub
 
     Private Sub btxConvertToUS_Click(sender As Object, e As EventArgs) Handles btxConvertToUS.Click
-        Dim updated As Boolean
-        updated = objGLI.ChangeToUS()
-
-        If updated = True Then
+        If objGLI.ChangeToUS() = True Then
             Call btxRefresh_Click(Nothing, Nothing)
             ShowHelpTip.ToastNotification(Me, strSwitchLocation & " " & strRestartAdvice, 5000, eToastPosition.MiddleCenter)
         End If

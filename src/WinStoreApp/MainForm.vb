@@ -206,11 +206,7 @@ Public Class MainForm
     Private Sub paeTitle_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles peTitle.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ReleaseCapture()
-            Dim iHwnd As Integer = Me.Handle.ToInt32()
-            Dim iMsg As Integer = WM_NCLBUTTONDOWN
-            Dim iWParam As Integer = HTCAPTION
-            Dim iLParam As Integer = 0
-            Call SendMessage(iHwnd, iMsg, iWParam, iLParam)
+            Call SendMessage(Me.Handle.ToInt32(), WM_NCLBUTTONDOWN, HTCAPTION, 0)
         End If
     End Sub
 
